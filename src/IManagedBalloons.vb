@@ -17,3 +17,7 @@ Public Interface IManagedBalloons
     ''' </summary>
     Function Add(name As String, leaderPoints As IEnumerable(Of DocumentUnitsPoint2d), intent As Inventor.GeometryIntent, Optional virtualComponent As Object = Nothing, Optional balloonStyle As Inventor.BalloonStyle = Nothing, Optional layer As Inventor.Layer = Nothing) As IManagedBalloon
 End Interface
+
+Public Interface IManagedBalloon
+    Inherits IManagedItem(Of Inventor.Balloon)
+End Interface

@@ -24,3 +24,7 @@ Public Interface IManagedCenterlines
     ''' </summary>
     Function AddCenteredPattern(name As String, patternCenter As GeometryIntent, centerEntities As IEnumerable(Of Object), Optional centermarkStyle As CentermarkStyle = Nothing, Optional layer As Layer = Nothing, Optional closed As Boolean = False) As IManagedCenterline
 End Interface
+
+Public Interface IManagedCenterline
+    Inherits IManagedItem(Of Centerline)
+End Interface

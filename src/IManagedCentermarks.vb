@@ -17,3 +17,7 @@ Public Interface IManagedCentermarks
     Function AddByCenterOfGravity(name As String, drawingView As DrawingView, Optional centermarkStyle As CentermarkStyle = Nothing, Optional layer As Layer = Nothing) As IManagedCentermark
     Function AddByWorkFeature(name As String, workFeature As Object, drawingView As DrawingView, Optional centermarkStyle As CentermarkStyle = Nothing, Optional layer As Layer = Nothing) As IManagedCentermark
 End Interface
+
+Public Interface IManagedCentermark
+    Inherits IManagedItem(Of Centermark)
+End Interface

@@ -12,3 +12,7 @@ Public Interface IManagedDrawingDimensions
        Sub Arrange()
 
 End Interface
+
+Public Interface IManagedDrawingDimension
+	Inherits IManagedItem(Of DrawingDimension)
+End Interface

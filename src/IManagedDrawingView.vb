@@ -69,3 +69,7 @@ Public Interface IManagedDrawingView
 #End Region
 
    End Interface
+
+Public Interface IManagedDrawingViews
+	Inherits IManagedCollectionWrapper(Of DrawingViews, IManagedDrawingView, DrawingView)
+End Interface

@@ -60,3 +60,9 @@ End Interface
 
 	ReadOnly Property NativeEntity As RadiusGeneralDimension
 End Interface
+
+Public Interface IManagedGeneralDimension
+    Inherits IManagedDrawingDimension
+
+    ReadOnly Property NativeEntity As GeneralDimension
+End Interface

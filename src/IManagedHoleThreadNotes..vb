@@ -12,3 +12,7 @@ Public Interface IManagedDrawingNotes
        ReadOnly Property HoleThreadNotes As IManagedHoleThreadNotes
 
    End Interface
+
+Public Interface IManagedDrawingNote
+	Inherits IManagedItem(Of DrawingNote)
+End Interface

@@ -21,3 +21,7 @@ Public Interface IManagedSheet
 	''' </summary>
 	ReadOnly Property Name As String
 End Interface
+
+Public Interface IManagedSheets
+	Inherits IManagedCollectionWrapper(Of Sheets, IManagedSheet, Sheet)
+End Interface
