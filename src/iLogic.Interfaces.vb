@@ -669,11 +669,13 @@ Public Module DoubleUtil
 
 	''' <summary>
 	''' Hashes the Single rounding, so any two non-zero values that DoublesAreEqual matches through
-	''' that rounding share a hash code. GetHashCode and EqualityComparer both depend on this
-	''' staying in step with DoublesAreEqual.
+	''' that rounding share a hash code. Values that round no further from zero than epsilonZero
+	''' does hash as zero, since each of them equals zero or a value below epsilonZero that does.
+	''' GetHashCode and EqualityComparer both depend on this staying in step with DoublesAreEqual.
 	''' </summary>
 	Function HashCodeForEquals(ByVal ra As Double) As Integer
 		Dim rr As Single = CSng(ra)
+		If System.Math.Abs(rr) <= CSng(epsilonZero) Then rr = 0
 		Return rr.GetHashCode
 	End Function
 	''' <summary>

@@ -114,6 +114,9 @@ Public Class DoubleForEqualsTests
 		lengths.Add(New DoubleForEquals(1.0), "one")
 		Assert.Equal("one", lengths(New DoubleForEquals(1.00000001)))
 		Assert.False(lengths.ContainsKey(New DoubleForEquals(1.001)))
+		lengths.Add(New DoubleForEquals(0.0), "zero")
+		Assert.Equal("zero", lengths(New DoubleForEquals(0.00000005)))
+		Assert.Equal(New DoubleForEquals(0.0).GetHashCode(), New DoubleForEquals(-0.00000005).GetHashCode())
 	End Sub
 
 End Class
