@@ -62,13 +62,11 @@ Imports Inventor
 		' Only these numeric types are compared. Long, String, Nothing and anything else return
 		' False even when the number matches.
 		If TypeOf obj Is DoubleForEquals Then
-			Dim df As DoubleForEquals = CType(obj, DoubleForEquals)
-			Return DoubleUtil.DoublesAreEqual(rVal, df.rVal)
+			Return DoubleUtil.DoublesAreEqual(rVal, CType(obj, DoubleForEquals).rVal)
 		ElseIf TypeOf obj Is Double Then
 			Return DoubleUtil.DoublesAreEqual(rVal, CType(obj, Double))
 		ElseIf TypeOf obj Is Int32 OrElse TypeOf obj Is Decimal OrElse TypeOf obj Is Single Then
-			Dim rr As Double = Convert.ToDouble(obj)
-			Return DoubleUtil.DoublesAreEqual(rVal, rr)
+			Return DoubleUtil.DoublesAreEqual(rVal, Convert.ToDouble(obj))
 		Else
 			Return False
 		End If
@@ -616,12 +614,10 @@ Public Module DoubleUtil
 	''' </summary>
 	Function DoublesAreEqual(ByVal ra As Double, ByVal rb As Double) As Boolean
 		If ra = rb Then Return True
-		If ra = 0 Then Return CDbl(System.Math.Abs(rb)) < epsilonZero
-		If rb = 0 Then Return CDbl(System.Math.Abs(ra)) < epsilonZero
+		If ra = 0 Then Return System.Math.Abs(rb) < epsilonZero
+		If rb = 0 Then Return System.Math.Abs(ra) < epsilonZero
 		' Switch to single precision
-		Dim rra As Single = CSng(ra)
-		Dim rrb As Single = CSng(rb)
-		Return rra = rrb
+		Return CSng(ra) = CSng(rb)
 	End Function
 	''' <summary>
 	''' Uses an absolute 1e-14 when either side is zero, and otherwise a difference of at most 1e-14
@@ -635,16 +631,16 @@ Public Module DoubleUtil
 		If ra = rb Then Return True
 
 		If ra = 0 Then
-			Return CDbl(System.Math.Abs(rb)) < epsilonTight
+			Return System.Math.Abs(rb) < epsilonTight
 		ElseIf rb = 0 Then
-			Return CDbl(System.Math.Abs(ra)) < epsilonTight
+			Return System.Math.Abs(ra) < epsilonTight
 		Else
-			maxDelta = CDbl(System.Math.Abs(ra - rb))
+			maxDelta = System.Math.Abs(ra - rb)
 
 			If maxDelta = 0 Then Return True
 
-			rma = CDbl(System.Math.Abs(ra))
-			rmb = CDbl(System.Math.Abs(rb))
+			rma = System.Math.Abs(ra)
+			rmb = System.Math.Abs(rb)
 
 
 			' Dividing by the larger magnitude makes the test symmetric, so swapping the arguments
@@ -656,7 +652,7 @@ Public Module DoubleUtil
 			End If
 
 			' Compare relatively at this precision
-			Return maxDelta <= 0.00000000000001
+			Return maxDelta <= epsilonTight
 		End If
 	End Function
 
